@@ -5,6 +5,7 @@ Imports Cylaza.Mediware.CAS.Domain
 
 Partial Class Pharmacy_SearchPhPettyCash
     Inherits System.Web.UI.Page
+    Implements System.Web.SessionState.IRequiresSessionState
     Private _genFun As New GenFunction
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
