@@ -34,17 +34,17 @@ start() {
             psql -q -h 127.0.0.1 -p $pgport -U postgres -v ON_ERROR_STOP=1 \
                 -f "$root/src/App_Data/Phpettycash.sql" -f "$root/stubs/oracle-compat.sql"
         fi
-        echo started postgres >> "$state/started"
+        echo postgres >> "$state/started"
     fi
     if ! running fastcgi; then
         (cd "$state" && exec setsid fastcgi-mono-server4 /applications=/:"$root/src/" /socket=tcp:127.0.0.1:9009 \
             > "$state/fastcgi.log" 2>&1 < /dev/null) &
         echo $! > "$state/fastcgi.pid"
-        echo started fastcgi >> "$state/started"
+        echo fastcgi >> "$state/started"
     fi
     if ! running nginx; then
         nginx -p "$state/" -c "$root/nginx.conf"
-        echo started nginx >> "$state/started"
+        echo nginx >> "$state/started"
     fi
     for _ in $(seq 60); do
         curl -s -o /dev/null http://127.0.0.1:8080/Login.aspx && break
@@ -53,11 +53,16 @@ start() {
     echo http://127.0.0.1:8080/Pharmacy/SearchPhPettyCash.aspx
 }
 
+# Stops the services named, or all three.
 stop() {
-    running nginx && kill "$(cat "$state/nginx.pid")"
-    running fastcgi && kill "$(cat "$state/fastcgi.pid")"
-    running postgres && su postgres -c "$pgbin/pg_ctl -D $state/pg -m fast -w stop" > /dev/null
-    rm -f "$state/started"
+    for name in ${*:-nginx fastcgi postgres}; do
+        running "$name" || continue
+        if [ "$name" = postgres ]; then
+            su postgres -c "$pgbin/pg_ctl -D $state/pg -m fast -w stop" > /dev/null
+        else
+            kill "$(cat "$state/$name.pid")"
+        fi
+    done
 }
 
 case "${1:-start}" in
@@ -65,11 +70,10 @@ case "${1:-start}" in
     stop) stop ;;
     test)
         build
-        rm -f "$state/started"
+        mkdir -p "$state" && : > "$state/started"
         start
-        started=$(cat "$state/started" 2>/dev/null || true)
         status=0
         dotnet test "$root/tests/Tests.vbproj" -nologo || status=$?
-        [ -z "$started" ] || stop
+        stop $(tac "$state/started")
         exit $status ;;
 esac
