@@ -75,7 +75,7 @@ Partial Class Pharmacy_SearchPhPettyCash
             ' Binding Nothing clears rows left from an earlier search.
             grdPetty.DataSource = Nothing
             grdPetty.DataBind()
-            ScriptManager.RegisterClientScriptBlock(Me, Page.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), "ShowError('Warning','Petty cash not found ')", True)
+            ScriptManager.RegisterClientScriptBlock(Me, Page.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), "ShowError('Warning','Petty cash not found ');", True)
         End If
         ScriptManager.RegisterClientScriptBlock(Me, Page.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), "dateload();", True)
     End Sub

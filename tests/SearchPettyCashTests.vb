@@ -11,12 +11,13 @@ Public Class SearchPettyCashTests
 
     Private Const Site As String = "http://127.0.0.1:8080/"
     Private Const PageUrl As String = Site & "Pharmacy/SearchPhPettyCash.aspx"
+    Private Const Database As String = "Host=127.0.0.1;Port=55432;Database=postgres;Username=postgres"
     Private ReadOnly _client As New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer, .AllowAutoRedirect = False})
     Private ReadOnly _today As String = Date.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
     Private _page As String
 
     Public Sub New()
-        Using con As New NpgsqlConnection("Host=127.0.0.1;Port=55432;Database=postgres;Username=postgres")
+        Using con As New NpgsqlConnection(Database)
             con.Open()
             Using cmd As New NpgsqlCommand("Delete From Phpettycash", con)
                 cmd.ExecuteNonQuery()
@@ -63,7 +64,7 @@ Public Class SearchPettyCashTests
         Assert.Equal({"1102"}, GridRows().Select(Function(r) r(1)))
         Search("31/02/2026", "", "0")
         Assert.Empty(GridRows())
-        Assert.Contains("ShowError('Warning','Petty cash not found ')", _page)
+        Assert.Contains("ShowError('Warning','Petty cash not found ');", _page)
     End Sub
 
     <Fact>
@@ -91,7 +92,7 @@ Public Class SearchPettyCashTests
     End Sub
 
     Private Sub AddVoucher(slno As Integer, pcNo As String, hoCode As String, day As Date, type As String, cancel As Integer)
-        Using con As New NpgsqlConnection("Host=127.0.0.1;Port=55432;Database=postgres;Username=postgres")
+        Using con As New NpgsqlConnection(Database)
             con.Open()
             Using cmd As New NpgsqlCommand("Insert Into Phpettycash (Pcc_Slno, Pc_No, Pcc_Mhcode, Pcd_Date, Pcc_Type, Pcc_Desc, Pcn_Amount, Pcc_Cancel) Values (@slno, @pcNo, @hoCode, @day, @type, 'Voucher', 10, @cancel)", con)
                 cmd.Parameters.AddWithValue("slno", slno)
