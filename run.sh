@@ -53,27 +53,26 @@ start() {
     echo http://127.0.0.1:8080/Pharmacy/SearchPhPettyCash.aspx
 }
 
-# Stops the services named, or all three.
+# Stops the services named.
 stop() {
-    for name in ${*:-nginx fastcgi postgres}; do
+    for name in "$@"; do
         running "$name" || continue
         if [ "$name" = postgres ]; then
             su postgres -c "$pgbin/pg_ctl -D $state/pg -m fast -w stop" > /dev/null
         else
             kill "$(cat "$state/$name.pid")"
         fi
+        rm -f "$state/$name.pid"
     done
 }
 
 case "${1:-start}" in
     start) build; start ;;
-    stop) stop ;;
+    stop) stop nginx fastcgi postgres ;;
     test)
         build
         mkdir -p "$state" && : > "$state/started"
+        trap 'stop $(tac "$state/started")' EXIT
         start
-        status=0
-        dotnet test "$root/tests/Tests.vbproj" -nologo || status=$?
-        stop $(tac "$state/started")
-        exit $status ;;
+        dotnet test "$root/tests/Tests.vbproj" -nologo ;;
 esac
