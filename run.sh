@@ -47,7 +47,7 @@ start() {
         echo nginx >> "$state/started"
     fi
     for _ in $(seq 60); do
-        curl -s -o /dev/null http://127.0.0.1:8080/Login.aspx && break
+        curl -sf -o /dev/null http://127.0.0.1:8080/Login.aspx && break
         sleep 1
     done
     echo http://127.0.0.1:8080/Pharmacy/SearchPhPettyCash.aspx
