@@ -86,7 +86,7 @@ Public Class SearchPettyCashTests
         Assert.NotEmpty(GridRows())
         PostBack(New Dictionary(Of String, String) From {{"btnClear", " Clear [Alt+C]"}})
         Assert.Equal("", Field("txtPcNo"))
-        Assert.Equal("0", Regex.Match(_page, "<option selected=""selected"" value=""([^""]*)""").Groups(1).Value)
+        Assert.Equal("0", SelectedType())
         Assert.DoesNotContain("id=""grdPetty""", _page)
         Assert.Equal(_today, Field("txtDate"))
     End Sub
@@ -124,7 +124,7 @@ Public Class SearchPettyCashTests
         Next
         form("txtDate") = Field("txtDate")
         form("txtPcNo") = Field("txtPcNo")
-        form("ddlMode") = Regex.Match(_page, "<option selected=""selected"" value=""([^""]*)""").Groups(1).Value
+        form("ddlMode") = SelectedType()
         For Each pair As KeyValuePair(Of String, String) In given
             form(pair.Key) = pair.Value
         Next
@@ -134,6 +134,10 @@ Public Class SearchPettyCashTests
 
     Private Function Field(id As String) As String
         Return WebUtility.HtmlDecode(Regex.Match(_page, "id=""" & id & """[^>]* value=""([^""]*)""").Groups(1).Value)
+    End Function
+
+    Private Function SelectedType() As String
+        Return Regex.Match(_page, "<option selected=""selected"" value=""([^""]*)""").Groups(1).Value
     End Function
 
     ' The grid's voucher rows, each as its cells' contents.
