@@ -53,10 +53,10 @@ Partial Class Pharmacy_SearchPhPettyCash
             strCriteria = strCriteria & " And Phpettycash.Pc_No like '%" & txtPcNo.Value.Trim.Replace("'", "''") & "%'"
         End If
         If txtDate.Value <> "" Then
-            Dim strTDate As Date
-            _genFun.ConvertToDate(txtDate.Value, strTDate, "dd/MM/yyyy")
+            Dim searchDate As Date
+            _genFun.ConvertToDate(txtDate.Value, searchDate, "dd/MM/yyyy")
             ' Trunc drops the time, so any voucher on that day matches.
-            strCriteria = strCriteria & " And Trunc(Phpettycash.Pcd_Date) =  To_Date('" & strTDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) & "','dd/MM/yyyy')"
+            strCriteria = strCriteria & " And Trunc(Phpettycash.Pcd_Date) =  To_Date('" & searchDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) & "','dd/MM/yyyy')"
         End If
         ' "0" means no type filter; any value other than "R" filters to "P".
         If ddlMode.SelectedValue <> "0" Then
